@@ -1,0 +1,34 @@
+Option Strict On
+Imports System.Xml
+Imports System.Threading
+Imports System.Net
+Public Class XmlDocumentAsync
+	Inherits XmlDocument
+	Private myThread As Thread
+	Private url As String
+
+	Public Event LoadComplete()
+
+	Public Sub LoadAsync(ByVal filename As String)
+		If myThread IsNot Nothing Then
+			Return
+		End If
+		url = filename
+		myThread = New Thread(AddressOf LoadAsyncThread)
+		myThread.Name = "XMLLoadAsync"
+		myThread.Start()
+	End Sub
+
+	Private Sub LoadAsyncThread()
+		Try
+			MyBase.Load(url)
+		Catch wex As WebException
+		Catch ex As Exception
+		Finally
+			' Raised on the loader thread before myThread is cleared, so LoadAsync called from
+			' a handler is ignored.
+			RaiseEvent LoadComplete()
+			myThread = Nothing
+		End Try
+	End Sub
+End Class
