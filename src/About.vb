@@ -174,7 +174,7 @@ Public Class About
     Private Sub cb_FontColor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_FontColor.SelectedIndexChanged
         ' The manual colour is parsed from t_fontcolor_fore, which needs at least six hex digits
         ' here.
-        If sender.selectedindex = fWindowState.wsFontColor.HEXCOLOR Then
+        If sender.selectedindex = fWindowState.wsFontColor.USER Then
             Me.t_fontcolor_fore.Enabled = True
             Me.Button1.Enabled = True
 
@@ -186,9 +186,9 @@ Public Class About
             Select Case cb_FontColor.SelectedIndex
                 Case fWindowState.wsFontColor.WHITE
                     l_fontsample_fore.ForeColor = Color.White
-                Case fWindowState.wsFontColor.DEFAULT
+                Case fWindowState.wsFontColor.Normal
                     l_fontsample_fore.ForeColor = Color.LightGreen
-                Case fWindowState.wsFontColor.GLAASS
+                Case fWindowState.wsFontColor.Black
                     l_fontsample_fore.ForeColor = Color.Cyan
                 Case Else
             End Select
@@ -981,35 +981,17 @@ Public Class About
         cChannelBefore.Items.Clear()
         cChannelAfter.Items.Clear()
         Dim tmpSD As StreamURLData
-        Dim sds As New StreamURLDatas
         ' Any exception ends the rebuild silently, leaving the lists only partly filled.
         Try
-            sds = RadikoURLDatas.GetRadikoChannelDatas(cRadikoArea.SelectedIndex + 1)
-            For i = 0 To sds.Item.Length - 1
-                If sds.Item(i) IsNot Nothing AndAlso sds.Item(i).ChannelName <> "" Then
-                    ChannelMapData(i) = sds.Item(i)
-                Else
-                    ' Empty preset slots show RadikoURLDatas.SU_OTTAVA.
-                    ChannelMapData(i) = RadikoURLDatas.SU_OTTAVA
-                End If
-            Next
+            ChannelMapData = RadikoURLDatas.GetChannelMap(cRadikoArea.SelectedIndex + 1, cfdata)
 
             If cfdata.Item IsNot Nothing Then
-                i = 0
-                For Each tmpSD In cfdata.Item()
+                For Each tmpSD In cfdata.Item
                     cChannelAfter.Items.Add(tmpSD.ChannelName)
-                    ' User entries on channels 1 to 16 replace that slot. Entries with channel 0
-                    ' fill slots 10 to 12 in list order, three at most.
-                    If tmpSD.ChannelNO > 0 AndAlso tmpSD.ChannelNO < 17 Then
-                        ChannelMapData(tmpSD.ChannelNO - 1) = tmpSD
-                    ElseIf tmpSD.ChannelNO = 0 AndAlso i < 3 Then
-                        ChannelMapData(9 + i) = tmpSD
-                        i = i + 1
-                    End If
                 Next
             End If
 
-            For i = 0 To sds.Item.Length - 1
+            For i = 0 To ChannelMapData.Length - 1
                 If i + 1 = index Then
                     lChannelMap.Items.Add(Format(i + 1, "[*00: ") & ChannelMapData(i).ChannelName & " ]")
                 Else
@@ -1055,7 +1037,7 @@ Public Class About
             If cChannelAfter.Text.Length > 2 Then
                 i = cfdata.SearchItem(cChannelAfter.Text)
                 If i < 0 Then Exit Sub
-                cfdata.Item(i).ChannelNO() = ch
+                cfdata.Item(i).ChannelNO = ch
             End If
             ' The changed channel is marked in the rebuilt map.
             Call ChannelMapReWrite(ch)

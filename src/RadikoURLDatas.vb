@@ -583,6 +583,40 @@ Public Module RadikoURLDatas
     End Function
 
     ''' <summary>
+    ''' The 16 presets as the main window plays them and the Channel ReMAP tab shows them: the
+    ''' area's defaults with the user's entries of cfdata laid over them, at index channel - 1.
+    ''' </summary>
+    Public Function GetChannelMap(ByVal PrefCode As RadikoURLDatas.Pref, ByVal cfdata As StreamURLDatas) As StreamURLData()
+        Dim ChannelMapData(15) As StreamURLData
+        Dim tmpSD As StreamURLData
+        Dim i As Integer
+        Dim sds As StreamURLDatas = GetRadikoChannelDatas(PrefCode)
+        For i = 0 To sds.Item.Length - 1
+            If sds.Item(i) IsNot Nothing AndAlso sds.Item(i).ChannelName <> "" Then
+                ChannelMapData(i) = sds.Item(i)
+            Else
+                ' Empty preset slots show RadikoURLDatas.SU_OTTAVA.
+                ChannelMapData(i) = RadikoURLDatas.SU_OTTAVA
+            End If
+        Next
+
+        If cfdata.Item IsNot Nothing Then
+            i = 0
+            For Each tmpSD In cfdata.Item
+                ' User entries on channels 1 to 16 replace that slot. Entries with channel 0
+                ' fill slots 10 to 12 in list order, three at most.
+                If tmpSD.ChannelNO > 0 AndAlso tmpSD.ChannelNO < 17 Then
+                    ChannelMapData(tmpSD.ChannelNO - 1) = tmpSD
+                ElseIf tmpSD.ChannelNO = 0 AndAlso i < 3 Then
+                    ChannelMapData(9 + i) = tmpSD
+                    i = i + 1
+                End If
+            Next
+        End If
+        Return ChannelMapData
+    End Function
+
+    ''' <summary>
     ''' A fixed list of 14 overseas and web channels in a fixed order. It is not padded to 16 and
     ''' does not include OTTAVA, AandG or the NHK entries. Its Beach FM and Smile FM entries are the
     ''' same fields used as fillers in the prefecture lists.
