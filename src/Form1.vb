@@ -22,7 +22,7 @@ Public Class Form1
     Private WithEvents noa As XmlDocumentAsync
     Private music As cMusic
     Private CheckedList As New ArrayList
-    Private WithEvents checkView As New CheckItView
+    Friend WithEvents checkView As New CheckItView
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = ProgramCommonValue.ProgramName
