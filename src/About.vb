@@ -424,7 +424,7 @@ Public Class About
             iChannel = Val(tChannel.Text)
             ' Items in ListBox1 read "NN: name", and Substring(3) skips "NN:". A channel with no
             ' item in ListBox1 throws, which leaves the name blank.
-            If iChannel > 0 AndAlso iChannel < 16 Then
+            If iChannel > 0 AndAlso iChannel < 17 Then
                 tDefaultName.Text = ListBox1.Items.Item(iChannel - 1).ToString.Substring(3)
             End If
         Catch
@@ -896,10 +896,10 @@ Public Class About
 
     Private Sub bAsxDirectSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAsxDirectSet.Click
 
+        ' The entry is registered on preset 11. The register resets EditID, so 11 is set after it
+        ' and carries the preset out through DirectSet when DataSave closes the dialog.
+        Call SearchAsxTabRegist("11")
         EditID = 11
-        ' The entry is registered on preset 11, and DataSave then writes the settings and closes
-        ' the dialog.
-        Call SearchAsxTabRegist(EditID.ToString())
         DataSave()
 
     End Sub

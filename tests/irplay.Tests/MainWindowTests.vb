@@ -2,6 +2,7 @@
 ''' Form1: start, listen to a preset, volume, settings dialog, exit.
 ''' </summary>
 Public Class MainWindowTests
+    Inherits WindowTests
 
     <Fact> Public Sub FirstStartOpensWithDefaultsAndSavesThem()
         NewDataPath()

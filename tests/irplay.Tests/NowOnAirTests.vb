@@ -2,6 +2,7 @@
 ''' Now on air, Check It! and the Recent Checked Music list.
 ''' </summary>
 Public Class NowOnAirTests
+    Inherits WindowTests
 
     Private noaFile As String
 

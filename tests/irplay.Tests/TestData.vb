@@ -62,14 +62,14 @@ Public Module TestData
     End Sub
 
     ''' <summary>
-    ''' Runs act on the first open form of type T once it shows: for a modal dialog, start this
-    ''' before the click that opens it.
+    ''' Runs act on the modal dialog of type T once it shows: start this before the click that
+    ''' opens it.
     ''' </summary>
     Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                   If shown Is Nothing OrElse Not shown.Visible Then Return
+                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(d) d.Modal)
+                                   If shown Is Nothing Then Return
                                    timer.Stop()
                                    act(shown)
                                End Sub
@@ -81,3 +81,16 @@ Public Module TestData
     End Function
 
 End Module
+
+''' <summary>
+''' Base of the test classes: after each test the windows it left open are disposed.
+''' </summary>
+Public MustInherit Class WindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
+    End Sub
+End Class
