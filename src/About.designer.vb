@@ -697,7 +697,6 @@
         '
         'cNOAPattern
         '
-        Me.cNOAPattern.ItemHeight = 12
         Me.cNOAPattern.Items.AddRange(New Object() {"none", "OTTAVA", "Classic fm", "XML", "Radiko Program", "977 MUSIC", "AandG", "UTF-8/HTML", "UTF-8/TEXT", "UTF-8/TEXTALL", "Shift-JIS/HTML", "Shift-JIS/TEXT", "Shift-JIS/TEXTALL", "EUC/HTML", "EUC/TEXT", "EUC/TEXTALL"})
         Me.cNOAPattern.Location = New System.Drawing.Point(80, 256)
         Me.cNOAPattern.Name = "cNOAPattern"

@@ -169,7 +169,9 @@ Public Class Form1
         ' The dialog rewrites the whole file, so it gets the current channel and volume first.
         SaveSettings()
         Dim dlg As New About
-        dlg.ShowDialog()
+        ' Mono centres a dialog on its owner without keeping it on the screen, as Windows does.
+        dlg.StartPosition = FormStartPosition.CenterScreen
+        dlg.ShowDialog(Me)
         If dlg.Apply Then
             ProgramCommonValue.XMLLoad(ProgramCommonValue.DataPath & DataFileName, cfdata)
             ApplySettings()
