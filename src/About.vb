@@ -183,15 +183,7 @@ Public Class About
         Else
             Me.t_fontcolor_fore.Enabled = False
             Me.Button1.Enabled = False
-            Select Case cb_FontColor.SelectedIndex
-                Case fWindowState.wsFontColor.WHITE
-                    l_fontsample_fore.ForeColor = Color.White
-                Case fWindowState.wsFontColor.Normal
-                    l_fontsample_fore.ForeColor = Color.LightGreen
-                Case fWindowState.wsFontColor.Black
-                    l_fontsample_fore.ForeColor = Color.Cyan
-                Case Else
-            End Select
+            l_fontsample_fore.ForeColor = fWindowState.FontColorOf(cb_FontColor.SelectedIndex, t_fontcolor_fore.Text, l_fontsample_fore.ForeColor)
         End If
     End Sub
 

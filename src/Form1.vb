@@ -53,16 +53,7 @@ Public Class Form1
             Me.BackgroundImage = BackGroundBitmap
         End Try
 
-        Select Case cfdata.WindowState.FontColor
-            Case fWindowState.wsFontColor.White
-                Me.ForeColor = Color.White
-            Case fWindowState.wsFontColor.Normal
-                Me.ForeColor = Color.LightGreen
-            Case fWindowState.wsFontColor.Black
-                Me.ForeColor = Color.Cyan
-            Case fWindowState.wsFontColor.USER
-                Me.ForeColor = ColorTranslator.FromHtml("#" & cfdata.WindowState.FontColorString.Substring(0, 6))
-        End Select
+        Me.ForeColor = fWindowState.FontColorOf(cfdata.WindowState.FontColor, cfdata.WindowState.FontColorString, Me.ForeColor)
 
         Dim area As RadikoURLDatas.Pref = cfdata.AreaCode
         If area = 0 Then area = RadikoURLDatas.Pref.TOKYO13

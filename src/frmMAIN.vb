@@ -341,6 +341,25 @@ End Class
     Public TimeFontSize As Integer
     Public TimeStringHide As Boolean
 
+    ''' <summary>
+    ''' The text colour that a FontColor value stands for, as the settings dialog's sample shows
+    ''' it: White, LightGreen (Normal), Cyan (Black) or, for USER, the RRGGBB that hex starts with.
+    ''' Any other value keeps current.
+    ''' </summary>
+    Public Shared Function FontColorOf(ByVal index As Integer, ByVal hex As String, ByVal current As Color) As Color
+        Select Case index
+            Case wsFontColor.White
+                Return Color.White
+            Case wsFontColor.Normal
+                Return Color.LightGreen
+            Case wsFontColor.Black
+                Return Color.Cyan
+            Case wsFontColor.USER
+                Return Color.FromArgb(Convert.ToInt32(hex.Substring(0, 2), 16), Convert.ToInt32(hex.Substring(2, 2), 16), Convert.ToInt32(hex.Substring(4, 2), 16))
+        End Select
+        Return current
+    End Function
+
     Public Enum wsFontColor
         White = 0
         Normal = 1
