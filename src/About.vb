@@ -512,6 +512,8 @@ Public Class About
         ' Attr 0 is treated as 1, the bit for index 0 ("none").
         If sd.Attr = 0 Then sd.Attr = 1
         SetChannelData(sd)
+        ' A read station has no InnerID (0, the first row's), so it is registered as a new one.
+        bCopy_Click(sender, e)
 
     End Sub
 

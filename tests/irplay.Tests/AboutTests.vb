@@ -125,7 +125,7 @@ Public Class AboutTests
     End Sub
 
     <Fact> Public Sub ExportAndImportOneStation()
-        WriteSettings(Nothing)
+        WriteSettings(Nothing, Station("First", 1))
         Dim dlg As About = OpenDialog(2)
         dlg.rb_clipboard.Checked = True
         dlg.tName.Text = "X"
@@ -139,6 +139,9 @@ Public Class AboutTests
         Assert.Equal("http://127.0.0.1/x", dlg.tLiveURL.Text)
         Assert.Equal(3, dlg.cNOAPattern.SelectedIndex)
         Assert.Equal("artist_name", dlg.tKeyText2.Text)
+        ' The imported station is added beside the others.
+        dlg.bRegist.PerformClick()
+        Assert.Equal({"1:First", ":X"}, ListRows(dlg))
         dlg.bCancel.PerformClick()
 
         ' The file way saves and reads the same XML.
