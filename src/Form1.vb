@@ -31,7 +31,6 @@ Public Class Form1
             cfdata.ListenChannel = 1
             cfdata.PlayerVolume = 50
             cfdata.WindowState.Refreshrate = 10
-            cfdata.WindowPosition = Me.Location
             SaveSettings()
         End If
         ApplySettings()
@@ -160,7 +159,8 @@ Public Class Form1
         ' The dialog rewrites the whole file, so it gets the current channel and volume first.
         SaveSettings()
         Dim dlg As New About
-        ' Mono centres a dialog on its owner without keeping it on the screen, as Windows does.
+        ' Windows keeps a dialog centred on its owner within the screen; Mono does not, so the
+        ' dialog is centred on the screen.
         dlg.StartPosition = FormStartPosition.CenterScreen
         dlg.ShowDialog(Me)
         If dlg.Apply Then
@@ -213,6 +213,8 @@ Public Class Form1
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         SaveSettings()
+        ' A load still running then finds no window to report to.
+        noa = Nothing
     End Sub
 
 End Class
