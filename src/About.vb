@@ -177,14 +177,11 @@ Public Class About
         If sender.selectedindex = fWindowState.wsFontColor.USER Then
             Me.t_fontcolor_fore.Enabled = True
             Me.Button1.Enabled = True
-
-            l_fontsample_fore.ForeColor = Color.FromArgb(Convert.ToInt32(t_fontcolor_fore.Text.Substring(0, 2), 16), Convert.ToInt32(t_fontcolor_fore.Text.Substring(2, 2), 16), Convert.ToInt32(t_fontcolor_fore.Text.Substring(4, 2), 16))
-
         Else
             Me.t_fontcolor_fore.Enabled = False
             Me.Button1.Enabled = False
-            l_fontsample_fore.ForeColor = fWindowState.FontColorOf(cb_FontColor.SelectedIndex, t_fontcolor_fore.Text, l_fontsample_fore.ForeColor)
         End If
+        l_fontsample_fore.ForeColor = fWindowState.FontColorOf(cb_FontColor.SelectedIndex, t_fontcolor_fore.Text, l_fontsample_fore.ForeColor)
     End Sub
 
     ''' <summary>
