@@ -468,7 +468,7 @@ Public Class About
             SaveFileDialog1.Filter = "XMLファイル(*.XML)|*.XML"
             SaveFileDialog1.AddExtension = True
             SaveFileDialog1.InitialDirectory = Application.StartupPath
-            SaveFileDialog1.FileName = Regex.Replace(sd.ChannelName, "\\\/\:\*\?\""\<\>\|\s", "")
+            SaveFileDialog1.FileName = Regex.Replace(sd.ChannelName, "[\\\/\:\*\?\""\<\>\|\s]", "")
             SaveFileDialog1.DefaultExt = "xml"
             If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return
             If ProgramCommonValue.XMLSave(SaveFileDialog1.FileName, sd) = True Then
@@ -610,7 +610,7 @@ Public Class About
             title = ""
             For i = 0 To asxurls.Length - 1
                 If asxurls(i).Length > 5 AndAlso asxurls(i).ToLower.Substring(0, 5) = "title" Then
-                    asxurls(i) = asxurls(i).Substring(0, asxurls(i).Length - 2)
+                    If asxurls(i).EndsWith(vbCrLf) Then asxurls(i) = asxurls(i).Substring(0, asxurls(i).Length - 2)
                     title = LTrim(asxurls(i).Substring(6))
                 End If
                 tnurl = getASXURL(asxurls(i), URL)
@@ -668,16 +668,17 @@ Public Class About
         If ss < 0 Then Return ""
 
         If src.Substring(ss, 1) = """" Then
-            se = src.Substring(ss + 1).IndexOf(""""c)
+            ss = ss + 1
+            se = src.Substring(ss).IndexOf(""""c)
         Else
             ' An unquoted value runs to the next space. A value with no closing quote or space is
             ' dropped.
-            se = src.Substring(ss + 1).IndexOf(" ")
+            se = src.Substring(ss).IndexOf(" ")
         End If
 
         If se < 0 Then Return ""
 
-        ret = src.Substring(ss + 1, se)
+        ret = src.Substring(ss, se)
         If re = True Then
             AsxSearch(webResponse(ret), URL)
         End If

@@ -142,6 +142,13 @@ Public Class AboutTests
         ' The imported station is added beside the others.
         dlg.bRegist.PerformClick()
         Assert.Equal({"1:First", ":X"}, ListRows(dlg))
+        ' The file way offers the name without the characters a file name can't hold.
+        dlg.rb_file.Checked = True
+        dlg.tName.Text = "AC/DC: Live?"
+        dlg.tLiveURL.Text = "http://127.0.0.1/acdc"
+        WhenShown(Of Form)(Sub(d) d.Close())
+        dlg.bExport.PerformClick()
+        Assert.Equal("ACDCLive", dlg.SaveFileDialog1.FileName)
         dlg.bCancel.PerformClick()
 
         ' The file way saves and reads the same XML.
@@ -236,7 +243,7 @@ Public Class AboutTests
 End Class
 
 ''' <summary>
-''' A web page on 127.0.0.1 that links an .asx, an .asf and a .pls, and those files.
+''' A web page on 127.0.0.1 with a one-line title that links an .asx (unquoted), an .asf and a .pls, and those files.
 ''' </summary>
 Public Class PageServer
     Implements IDisposable
@@ -267,8 +274,8 @@ Public Class PageServer
             Dim body As String = ""
             Select Case ctx.Request.Url.AbsolutePath
                 Case "/"
-                    body = "<html><head><title>Test Radio - Home</title></head><body>" & vbCrLf &
-                        "<a href=""" & Address & "one.asx"">one</a> <a href=""./two.asf"">two</a>" & vbCrLf &
+                    body = "<html><head><title>Test Radio</title></head><body>" & vbCrLf &
+                        "<a href=" & Address & "one.asx target=_blank>one</a> <a href=""./two.asf"">two</a>" & vbCrLf &
                         "<a href=""" & Address & "three.pls"">three</a></body></html>"
                 Case "/one.asx"
                     body = "<asx version=""3.0""><title>One FM</title><entry><ref href=""mms://127.0.0.1/one""/></entry></asx>"
