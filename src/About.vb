@@ -172,8 +172,8 @@ Public Class About
     End Sub
 
     Private Sub cb_FontColor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_FontColor.SelectedIndexChanged
-        ' The manual colour is parsed from t_fontcolor_fore, which needs at least six hex digits
-        ' here.
+        ' The manual colour is parsed from t_fontcolor_fore; with fewer than six hex digits the
+        ' sample keeps its colour.
         If sender.selectedindex = fWindowState.wsFontColor.USER Then
             Me.t_fontcolor_fore.Enabled = True
             Me.Button1.Enabled = True
@@ -200,10 +200,12 @@ Public Class About
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ColorDialog1.Color = Color.FromArgb(Convert.ToInt32(t_fontcolor_fore.Text.Substring(0, 2), 16), Convert.ToInt32(t_fontcolor_fore.Text.Substring(2, 2), 16), Convert.ToInt32(t_fontcolor_fore.Text.Substring(4, 2), 16))
+        ' A colour text shorter than six digits leaves the dialog on its last colour.
+        ColorDialog1.Color = fWindowState.FontColorOf(fWindowState.wsFontColor.USER, t_fontcolor_fore.Text, ColorDialog1.Color)
 
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            t_fontcolor_fore.Text = Hex(ColorDialog1.Color.ToArgb.ToString).Substring(2)
+            ' ToArgb gives AARRGGBB, eight hex digits with an opaque alpha; RRGGBB follows it.
+            t_fontcolor_fore.Text = Hex(ColorDialog1.Color.ToArgb).Substring(2)
         End If
     End Sub
 

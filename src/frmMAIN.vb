@@ -344,7 +344,7 @@ End Class
     ''' <summary>
     ''' The text colour that a FontColor value stands for, as the settings dialog's sample shows
     ''' it: White, LightGreen (Normal), Cyan (Black) or, for USER, the RRGGBB that hex starts with.
-    ''' Any other value keeps current.
+    ''' Any other value, or a hex of fewer than six digits, keeps current.
     ''' </summary>
     Public Shared Function FontColorOf(ByVal index As Integer, ByVal hex As String, ByVal current As Color) As Color
         Select Case index
@@ -355,7 +355,7 @@ End Class
             Case wsFontColor.Black
                 Return Color.Cyan
             Case wsFontColor.USER
-                Return Color.FromArgb(Convert.ToInt32(hex.Substring(0, 2), 16), Convert.ToInt32(hex.Substring(2, 2), 16), Convert.ToInt32(hex.Substring(4, 2), 16))
+                If hex.Length >= 6 Then Return Color.FromArgb(Convert.ToInt32(hex.Substring(0, 2), 16), Convert.ToInt32(hex.Substring(2, 2), 16), Convert.ToInt32(hex.Substring(4, 2), 16))
         End Select
         Return current
     End Function

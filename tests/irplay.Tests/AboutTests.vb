@@ -40,6 +40,11 @@ Public Class AboutTests
         dlg.n_NOARefreshrate.Value = 30
         dlg.cb_FontColor.SelectedIndex = fWindowState.wsFontColor.USER
         Assert.True(dlg.t_fontcolor_fore.Enabled)
+        ' A shortened colour still opens the colour dialog, and its OK gives six hex digits.
+        dlg.t_fontcolor_fore.Text = "12"
+        WhenShown(Of Form)(Sub(d) d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
+        dlg.Button1.PerformClick()
+        Assert.Equal(6, dlg.t_fontcolor_fore.Text.Length)
         dlg.t_fontcolor_fore.Text = "12G456"
         Assert.Equal("120456", dlg.t_fontcolor_fore.Text)
         Assert.Equal(Color.FromArgb(&H12, &H4, &H56).ToArgb, dlg.l_fontsample_fore.ForeColor.ToArgb)
