@@ -62,58 +62,56 @@ Public Class About
             ProgramCommonValue.DataPath = ProgramCommonValue.DataPath & "\"
         End If
 
-        ' The controls are filled only when cfdata.xml loads; otherwise the designer defaults stay
-        ' and the station list is empty.
-        If ProgramCommonValue.XMLLoad(ProgramCommonValue.DataPath & "cfdata.xml", cfdata) = True Then
-            c_Minimize.Checked = cfdata.WindowStateMinimize
-            c_EnableHotkey.Checked = cfdata.EnableCheckItHotkey
-            c_Clipboard.Checked = cfdata.CopyToClipBoard
-            c_Amazon.Checked = cfdata.DirectAmazon
-            ' Only 5 to 60 is accepted, which matches the Minimum and Maximum of n_NOARefreshrate;
-            ' NumericUpDown throws for a Value outside that range.
-            If cfdata.WindowState.Refreshrate > 4 AndAlso cfdata.WindowState.Refreshrate < 61 Then
-                n_NOARefreshrate.Value = cfdata.WindowState.Refreshrate
-            End If
-
-            ' FontColorString holds 12 hex digits, foreground RRGGBB then background RRGGBB;
-            ' "00FF77000000" gives fore "00FF77" and back "000000".
-            If cfdata.WindowState.FontColorString IsNot Nothing AndAlso cfdata.WindowState.FontColorString.Length = 12 Then
-                t_fontcolor_fore.Text = cfdata.WindowState.FontColorString.Substring(0, 6)
-                t_fontcolor_back.Text = cfdata.WindowState.FontColorString.Substring(6, 6)
-            Else
-                t_fontcolor_fore.Text = "00FF77"
-                t_fontcolor_back.Text = "000000"
-            End If
-            ' FontColor is an index into cb_FontColor (white, standard, light blue, manual), so
-            ' the wsFontColor values must keep that order. Setting it raises
-            ' cb_FontColor_SelectedIndexChanged, which updates the sample label.
-            cb_FontColor.SelectedIndex = cfdata.WindowState.FontColor
-            tBackgroundFilename.Text = cfdata.BackgroundImgFile
-            ' A non-empty name was already previewed by TextChanged when Text was set. Setting an
-            ' empty name raises no TextChanged while the box is already empty, so the default
-            ' image is set here directly.
-            If tBackgroundFilename.Text <> "" Then
-                cDefaultBG.Checked = False
-            Else
-                l_fontsample_fore.BackgroundImage = PictureBox2.BackgroundImage
-            End If
-
-            cRadikoArea.Items.AddRange(RadikoURLDatas.PrefStrANK)
-            ' AreaCode is 1-based into PrefStrANK, and 99 means the last entry. A code of 0, or
-            ' one past the last regular entry, falls back to index 12. Setting SelectedIndex
-            ' raises cRadikoArea_SelectedIndexChanged, which fills ListBox1, so the items must be
-            ' added first.
-            If cfdata.AreaCode = 99 Then
-                cRadikoArea.SelectedIndex = cRadikoArea.Items.Count - 1
-            ElseIf cfdata.AreaCode = 0 OrElse cfdata.AreaCode > cRadikoArea.Items.Count - 1 Then
-                cRadikoArea.SelectedIndex = 12
-            Else
-                cRadikoArea.SelectedIndex = cfdata.AreaCode - 1
-            End If
-
-            SetChannelList()
-
+        ' Without a readable cfdata.xml, cfdata keeps its defaults (AreaCode 0 among them) and the
+        ' controls are filled from those; the station list is then empty.
+        ProgramCommonValue.XMLLoad(ProgramCommonValue.DataPath & "cfdata.xml", cfdata)
+        c_Minimize.Checked = cfdata.WindowStateMinimize
+        c_EnableHotkey.Checked = cfdata.EnableCheckItHotkey
+        c_Clipboard.Checked = cfdata.CopyToClipBoard
+        c_Amazon.Checked = cfdata.DirectAmazon
+        ' Only 5 to 60 is accepted, which matches the Minimum and Maximum of n_NOARefreshrate;
+        ' NumericUpDown throws for a Value outside that range.
+        If cfdata.WindowState.Refreshrate > 4 AndAlso cfdata.WindowState.Refreshrate < 61 Then
+            n_NOARefreshrate.Value = cfdata.WindowState.Refreshrate
         End If
+
+        ' FontColorString holds 12 hex digits, foreground RRGGBB then background RRGGBB;
+        ' "00FF77000000" gives fore "00FF77" and back "000000".
+        If cfdata.WindowState.FontColorString IsNot Nothing AndAlso cfdata.WindowState.FontColorString.Length = 12 Then
+            t_fontcolor_fore.Text = cfdata.WindowState.FontColorString.Substring(0, 6)
+            t_fontcolor_back.Text = cfdata.WindowState.FontColorString.Substring(6, 6)
+        Else
+            t_fontcolor_fore.Text = "00FF77"
+            t_fontcolor_back.Text = "000000"
+        End If
+        ' FontColor is an index into cb_FontColor (white, standard, light blue, manual), so
+        ' the wsFontColor values must keep that order. Setting it raises
+        ' cb_FontColor_SelectedIndexChanged, which updates the sample label.
+        cb_FontColor.SelectedIndex = cfdata.WindowState.FontColor
+        tBackgroundFilename.Text = cfdata.BackgroundImgFile
+        ' A non-empty name was already previewed by TextChanged when Text was set. Setting an
+        ' empty name raises no TextChanged while the box is already empty, so the default
+        ' image is set here directly.
+        If tBackgroundFilename.Text <> "" Then
+            cDefaultBG.Checked = False
+        Else
+            l_fontsample_fore.BackgroundImage = PictureBox2.BackgroundImage
+        End If
+
+        cRadikoArea.Items.AddRange(RadikoURLDatas.PrefStrANK)
+        ' AreaCode is 1-based into PrefStrANK, and 99 means the last entry. A code of 0, or
+        ' one past the last regular entry, falls back to index 12. Setting SelectedIndex
+        ' raises cRadikoArea_SelectedIndexChanged, which fills ListBox1, so the items must be
+        ' added first.
+        If cfdata.AreaCode = 99 Then
+            cRadikoArea.SelectedIndex = cRadikoArea.Items.Count - 1
+        ElseIf cfdata.AreaCode = 0 OrElse cfdata.AreaCode > cRadikoArea.Items.Count - 1 Then
+            cRadikoArea.SelectedIndex = 12
+        Else
+            cRadikoArea.SelectedIndex = cfdata.AreaCode - 1
+        End If
+
+        SetChannelList()
 
 
     End Sub

@@ -66,8 +66,15 @@ Public Class AboutTests
     End Sub
 
     <Fact> Public Sub AreaCodes0And99MapToTokyoAndTheLastArea()
-        WriteSettings(Sub(su) su.AreaCode = 0)
+        ' Without cfdata.xml the dialog starts from the defaults, AreaCode 0 among them.
+        NewDataPath()
         Dim dlg As About = OpenDialog()
+        Assert.Equal(RadikoURLDatas.Pref.TOKYO13 - 1, dlg.cRadikoArea.SelectedIndex)
+        dlg.bOK.PerformClick()
+        Assert.Equal(RadikoURLDatas.Pref.TOKYO13, ReadSettings().AreaCode)
+
+        WriteSettings(Sub(su) su.AreaCode = 0)
+        dlg = OpenDialog()
         Assert.Equal(RadikoURLDatas.Pref.TOKYO13 - 1, dlg.cRadikoArea.SelectedIndex)
         dlg.cRadikoArea.SelectedIndex = dlg.cRadikoArea.Items.Count - 1
         dlg.bOK.PerformClick()
