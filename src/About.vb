@@ -240,8 +240,9 @@ Public Class About
         Dim editItem As StreamURLData
         Dim ListenNowItem As StreamURLData
 
-        ' Needs a selected row. Column 0 holds the list position, which SetChannelList also stored
-        ' as InnerID.
+        ' Without a selected row nothing happens. Column 0 holds the list position, which
+        ' SetChannelList also stored as InnerID.
+        If ListView1.SelectedItems.Count < 1 Then Return
         iID = cfdata.getIndex(Val(ListView1.SelectedItems(0).SubItems(0).Text))
         If iID < 0 Then Return
         SetChannelData(cfdata.Item(iID))
@@ -838,7 +839,9 @@ Public Class About
     End Sub
 
     Private Sub lAsxList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lAsxList.SelectedIndexChanged
-        ' Items hold "url|title"; the title part is optional.
+        ' Items hold "url|title"; the title part is optional. With none selected there is nothing
+        ' to read.
+        If sender.selectedItem Is Nothing Then Return
         Dim selItem() As String = sender.selectedItem.split("|")
 
         tAsxURL.Text = selItem(0)

@@ -216,6 +216,9 @@ Public Class AboutTests
     <Fact> Public Sub DirectPutsTheFoundStreamOnPreset11()
         WriteSettings(Nothing)
         Dim dlg As About = OpenDialog(3)
+        ' Listen now with no row selected does nothing.
+        dlg.miListenNow.PerformClick()
+        Assert.True(dlg.Visible)
         dlg.tAsxRegistName.Text = "Found"
         dlg.tAsxURL.Text = "http://127.0.0.1/found.asx"
         dlg.bAsxDirectSet.PerformClick()
