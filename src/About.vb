@@ -770,7 +770,7 @@ Public Class About
         Dim sr As StreamReader
         Dim st As Stream
         Dim req As HttpWebRequest
-        Dim res As WebResponse
+        Dim res As WebResponse = Nothing
 
         Try
 
@@ -791,7 +791,8 @@ Public Class About
             End If
 
             sr = New StreamReader(st, enc)
-            While sr.Peek() >= 0
+            ' Peek gives -1 whenever the network has sent nothing more yet, so the end is asked for.
+            While Not sr.EndOfStream
                 sb.Append(sr.ReadLine()).Append(vbCrLf)
             End While
             res.Close()
@@ -799,6 +800,8 @@ Public Class About
             Return sb.ToString()
         Catch
             Return ""
+        Finally
+            If res IsNot Nothing Then res.Close()
         End Try
 
     End Function

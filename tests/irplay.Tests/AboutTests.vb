@@ -258,7 +258,7 @@ Public Class AboutTests
 End Class
 
 ''' <summary>
-''' A web page on 127.0.0.1 with a one-line title that links an .asx (unquoted), an .asf and a .pls, and those files.
+''' A web page on 127.0.0.1, sent in two parts, with a one-line title that links an .asx (unquoted), an .asf and a .pls, and those files.
 ''' </summary>
 Public Class PageServer
     Implements IDisposable
@@ -302,8 +302,16 @@ Public Class PageServer
             Dim bytes() As Byte = Text.Encoding.UTF8.GetBytes(body)
             ctx.Response.KeepAlive = False
             ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
+            ' The first line comes alone, as a slow network gives it.
+            Dim first As Integer = body.IndexOf(vbLf) + 1
+            Try
+                ctx.Response.OutputStream.Write(bytes, 0, first)
+                Threading.Thread.Sleep(200)
+                ctx.Response.OutputStream.Write(bytes, first, bytes.Length - first)
+                ctx.Response.Close()
+            Catch
+                ' The test ended, and the listener closed, while the page was on its way.
+            End Try
         End While
     End Sub
 
