@@ -23,10 +23,13 @@ Public Class XmlDocumentAsync
 		Try
 			MyBase.Load(url)
 		Catch wex As WebException
+			' A failed load leaves no nodes, not the part read before the fault.
+			MyBase.RemoveAll()
 		Catch ex As Exception
+			MyBase.RemoveAll()
 		Finally
 			' Raised on the loader thread before myThread is cleared, so LoadAsync called from
-			' a handler is ignored.
+			' a handler is ignored. After a failed load the document is empty.
 			RaiseEvent LoadComplete()
 			myThread = Nothing
 		End Try

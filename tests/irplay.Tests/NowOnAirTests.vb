@@ -35,8 +35,8 @@ Public Class NowOnAirTests
         f.Timer1.Interval = 50
         WriteSong("Next", "Song")
         Pump(Function() f.lNowOnAir.Text = "Next / Song")
-        ' A failed load leaves nothing on air and nothing to check.
-        IO.File.WriteAllText(noaFile, "not xml")
+        ' A failed load leaves nothing on air and nothing to check, even where a song was read.
+        IO.File.WriteAllText(noaFile, "<noa><artist_name>Half</artist_name><music_name>Read</music_name></noa><")
         Pump(Function() f.lNowOnAir.Text = "")
         f.miCheckIt.PerformClick()
         Assert.Empty(CheckedItems(f))
