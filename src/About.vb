@@ -226,6 +226,8 @@ Public Class About
 
     Private Sub tBackgroundFilename_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tBackgroundFilename.TextChanged
         Try
+            ' The previous file's bitmap is let go, and its file with it.
+            If l_fontsample_fore.BackgroundImage IsNot PictureBox2.BackgroundImage Then l_fontsample_fore.BackgroundImage?.Dispose()
             l_fontsample_fore.BackgroundImage = Nothing
             l_fontsample_fore.BackgroundImage = New Bitmap(tBackgroundFilename.Text)
             l_fontsample_fore.BackColor = SystemColors.Control

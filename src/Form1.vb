@@ -47,6 +47,8 @@ Public Class Form1
     Private Sub ApplySettings()
         Me.TopMost = cfdata.WindowStateTopMost
         Try
+            ' The previous file's bitmap is let go, and its file with it.
+            If Me.BackgroundImage IsNot BackGroundBitmap Then Me.BackgroundImage?.Dispose()
             Me.BackgroundImage = New Bitmap(cfdata.BackgroundImgFile)
         Catch
             Me.BackgroundImage = BackGroundBitmap

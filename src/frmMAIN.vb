@@ -23,11 +23,12 @@ Public Module ProgramCommonValue
             If IO.File.Exists(filename) Then
                 Dim myXmlSerial As New System.Xml.Serialization.XmlSerializer(GetType(StreamURLDatas))
                 'Fileを開く
-                Dim memReader As New IO.StreamReader(filename)
-                'XMLファイルから読み込み、逆シリアル化する
-                su = CType(myXmlSerial.Deserialize(memReader), StreamURLDatas)
-                'ファイルを閉じる
-                memReader.Close()
+                Using memReader As New IO.StreamReader(filename)
+                    'XMLファイルから読み込み、逆シリアル化する
+                    su = CType(myXmlSerial.Deserialize(memReader), StreamURLDatas)
+                    'ファイルを閉じる
+                    memReader.Close()
+                End Using
             Else
                 Return False
             End If
@@ -41,11 +42,12 @@ Public Module ProgramCommonValue
             If IO.File.Exists(filename) Then
                 Dim myXmlSerial As New System.Xml.Serialization.XmlSerializer(GetType(StreamURLData))
                 'Fileを開く
-                Dim memReader As New IO.StreamReader(filename)
-                'XMLファイルから読み込み、逆シリアル化する
-                su = CType(myXmlSerial.Deserialize(memReader), StreamURLData)
-                'ファイルを閉じる
-                memReader.Close()
+                Using memReader As New IO.StreamReader(filename)
+                    'XMLファイルから読み込み、逆シリアル化する
+                    su = CType(myXmlSerial.Deserialize(memReader), StreamURLData)
+                    'ファイルを閉じる
+                    memReader.Close()
+                End Using
             Else
                 Return False
             End If
@@ -199,9 +201,10 @@ End Module
     ''' <summary>
     ''' Shifts the later items down one place and drops the last slot. Example: 4 items, delete
     ''' index 1 leaves old items 0, 2, 3 and returns 3. A single item leaves a zero-length array.
+    ''' An index outside the array changes nothing and gives -1.
     ''' </summary>
     Public Function DeleteItem(ByVal index As Integer) As Integer
-        If Item Is Nothing Then
+        If Item Is Nothing OrElse index < 0 OrElse index > Item.Length - 1 Then
             Return (-1)
         End If
 
