@@ -411,11 +411,11 @@ Public Module StartUp
     Public Const SWP_NOREPOSITION As Integer = 512
     Public Const SWP_NOSENDCHANGING As Integer = 1024
     Public Const SWP_NOSIZE As Integer = 1
-    Public Const SWP_NOZODER As Integer = 4
+    Public Const SWP_NOZORDER As Integer = 4
     Public Const SWP_SHOWWINDOW As Integer = 64
 
     Public Declare Ansi Function GetActiveWindow Lib "user32.dll" () As IntPtr
-    Public Declare Ansi Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Integer
+    Public Declare Ansi Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Integer
 
     Private frm As Form1 = New Form1
     <CLSCompliant(False)> Public mp As New WindowsMediaPlayer
