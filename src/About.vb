@@ -12,7 +12,7 @@ Public Class About
     ''' <summary>
     ''' One slot per preset channel 1 to 16, at index channel - 1.
     ''' </summary>
-    Private ChannelMapData(15) As StreamURLData
+    Private ChannelMapData(MaxChannel - 1) As StreamURLData
 
     Private flag As Boolean = False
 
@@ -64,7 +64,7 @@ Public Class About
 
         ' Without a readable cfdata.xml, cfdata keeps its defaults (AreaCode 0 among them) and the
         ' controls are filled from those; the station list is then empty.
-        ProgramCommonValue.XMLLoad(ProgramCommonValue.DataPath & "cfdata.xml", cfdata)
+        ProgramCommonValue.XMLLoad(ProgramCommonValue.DataPath & DataFileName, cfdata)
         c_Minimize.Checked = cfdata.WindowStateMinimize
         c_EnableHotkey.Checked = cfdata.EnableCheckItHotkey
         c_Clipboard.Checked = cfdata.CopyToClipBoard
@@ -103,7 +103,7 @@ Public Class About
         ' one past the last regular entry, falls back to index 12. Setting SelectedIndex
         ' raises cRadikoArea_SelectedIndexChanged, which fills ListBox1, so the items must be
         ' added first.
-        If cfdata.AreaCode = 99 Then
+        If cfdata.AreaCode = RadikoURLDatas.Pref.OVERSEA99 Then
             cRadikoArea.SelectedIndex = cRadikoArea.Items.Count - 1
         ElseIf cfdata.AreaCode = 0 OrElse cfdata.AreaCode > cRadikoArea.Items.Count - 1 Then
             cRadikoArea.SelectedIndex = 12
@@ -146,13 +146,13 @@ Public Class About
         ' Reverses the mapping in About_Load: the last entry is stored as 99 and every other entry
         ' as index + 1 (index 12 becomes 13).
         If cRadikoArea.SelectedIndex = cRadikoArea.Items.Count - 1 Then
-            cfdata.AreaCode = 99
+            cfdata.AreaCode = RadikoURLDatas.Pref.OVERSEA99
         Else
             cfdata.AreaCode = cRadikoArea.SelectedIndex + 1
         End If
         cfdata.RadikoAREA = cRadikoArea.Text
 
-        ProgramCommonValue.XMLSave(ProgramCommonValue.DataPath & "cfdata.xml", cfdata)
+        ProgramCommonValue.XMLSave(ProgramCommonValue.DataPath & DataFileName, cfdata)
 
         ' Apply reads this flag; Cancel leaves it False.
         flag = True
@@ -383,7 +383,7 @@ Public Class About
             bCopy.Enabled = False
             EditID = -1
         Else
-            If sd.ChannelNO > 0 AndAlso sd.ChannelNO < 17 Then
+            If sd.ChannelNO > 0 AndAlso sd.ChannelNO <= MaxChannel Then
                 tChannel.Text = sd.ChannelNO.ToString
             Else
                 tChannel.Text = ""
@@ -416,7 +416,7 @@ Public Class About
             iChannel = Val(tChannel.Text)
             ' Items in ListBox1 read "NN: name", and Substring(3) skips "NN:". A channel with no
             ' item in ListBox1 throws, which leaves the name blank.
-            If iChannel > 0 AndAlso iChannel < 17 Then
+            If iChannel > 0 AndAlso iChannel <= MaxChannel Then
                 tDefaultName.Text = ListBox1.Items.Item(iChannel - 1).ToString.Substring(3)
             End If
         Catch
@@ -441,7 +441,7 @@ Public Class About
         ' gives 3, and text that is not a number gives 0 through Val.
         If tChannel.Text = "" Then
             sd.ChannelNO = -1
-        ElseIf Val(tChannel.Text) < 0 OrElse Val(tChannel.Text) > 16 Then
+        ElseIf Val(tChannel.Text) < 0 OrElse Val(tChannel.Text) > MaxChannel Then
             sd.ChannelNO = -1
         Else
             sd.ChannelNO = Int(Val(tChannel.Text))
@@ -1024,7 +1024,7 @@ Public Class About
 
         ' Channels below 1 or above 16 change nothing.
         If ch < 1 Then
-        ElseIf ch > 16 Then
+        ElseIf ch > MaxChannel Then
             Exit Sub
         Else
             ' The entry that holds this preset, matched by name, loses its number first. A blank

@@ -522,11 +522,11 @@ Public Module RadikoURLDatas
         ' Length is 2 and all 14 fillers go in. With 15 or more regional stations, Length is
         ' already 16 or more. Then nothing is added, and with more than 14 the list is longer than
         ' 16.
-        If strURLDatas.Item.Length < 16 Then
+        If strURLDatas.Item.Length < MaxChannel Then
             ' VB evaluates the start and end of a For loop once. The range is therefore fixed by
             ' the count before filling, and the AddItem calls inside the loop do not change how
             ' many times it runs. The fill only reaches 16 if each AddItem call grows Item by one.
-            For i As Integer = strURLDatas.Item.Length To 15
+            For i As Integer = strURLDatas.Item.Length To MaxChannel - 1
                 ' The filler is chosen by absolute slot number, not by how many fillers were added
                 ' so far. A long regional list therefore pushes out the low-numbered fillers
                 ' first, while the NHK entries in slots 13 to 15 survive. Reordering these cases
@@ -587,7 +587,7 @@ Public Module RadikoURLDatas
     ''' area's defaults with the user's entries of cfdata laid over them, at index channel - 1.
     ''' </summary>
     Public Function GetChannelMap(ByVal PrefCode As RadikoURLDatas.Pref, ByVal cfdata As StreamURLDatas) As StreamURLData()
-        Dim ChannelMapData(15) As StreamURLData
+        Dim ChannelMapData(MaxChannel - 1) As StreamURLData
         Dim tmpSD As StreamURLData
         Dim i As Integer
         Dim sds As StreamURLDatas = GetRadikoChannelDatas(PrefCode)
@@ -605,7 +605,7 @@ Public Module RadikoURLDatas
             For Each tmpSD In cfdata.Item
                 ' User entries on channels 1 to 16 replace that slot. Entries with channel 0
                 ' fill slots 10 to 12 in list order, three at most.
-                If tmpSD.ChannelNO > 0 AndAlso tmpSD.ChannelNO < 17 Then
+                If tmpSD.ChannelNO > 0 AndAlso tmpSD.ChannelNO <= MaxChannel Then
                     ChannelMapData(tmpSD.ChannelNO - 1) = tmpSD
                 ElseIf tmpSD.ChannelNO = 0 AndAlso i < 3 Then
                     ChannelMapData(9 + i) = tmpSD
