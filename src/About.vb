@@ -53,8 +53,6 @@ Public Class About
         listViewItemSorter = New ListViewItemComparer()                     ' ListViewItemComparerクラスのインスタンス化
         ListView1.ListViewItemSorter = listViewItemSorter         ' ListViewItemComparerクラスのインスタンスを割り当て
 
-        Dim i As Integer = 0
-
         Label1.Text = ProgramCommonValue.ProgramName
         ' DataPath must be non-empty here. The trailing backslash makes "cfdata.xml" land as a
         ' file inside that folder.
@@ -240,7 +238,6 @@ Public Class About
     Private Sub miListenNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miListenNow.Click
         Dim iID As Integer
         Dim editItem As StreamURLData
-        Dim ListenNowItem As StreamURLData
 
         ' Without a selected row nothing happens. Column 0 holds the list position, which
         ' SetChannelList also stored as InnerID.
@@ -248,10 +245,9 @@ Public Class About
         iID = cfdata.getIndex(Val(ListView1.SelectedItems(0).SubItems(0).Text))
         If iID < 0 Then Return
         SetChannelData(cfdata.Item(iID))
-        ListenNowItem = GetChannelData()
-        If ListenNowItem Is Nothing Then Return
+        editItem = GetChannelData()
+        If editItem Is Nothing Then Return
 
-        editItem = ListenNowItem
         ' The copy goes to preset 11, and ChannelIdCheck first takes 11 away from any other entry.
         editItem.ChannelNO = 11
         ChannelIdCheck(editItem.ChannelNO)
@@ -938,8 +934,8 @@ Public Class About
     Private Sub cRadikoArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cRadikoArea.SelectedIndexChanged
 
         Dim sd As StreamURLData
-        Dim sds As New StreamURLDatas
-        Dim areaID As RadikoURLDatas.Pref = Nothing
+        Dim sds As StreamURLDatas
+        Dim areaID As RadikoURLDatas.Pref
         Dim i As Integer
 
         ' Same index-to-area mapping as DataSave: the last entry is OVERSEA99, and the others are
@@ -1016,7 +1012,6 @@ Public Class About
     Private Sub bChannelMapChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bChannelMapChange.Click
 
         Dim i As Integer, ch As Integer
-        Dim sd As New StreamURLData
         If cChannelBefore.Text.Length < 3 Then Exit Sub
         ' Before items read "NN: name": the first two characters are the channel, and the name
         ' starts at index 4.
