@@ -698,7 +698,7 @@ Public Class About
     Private Function getPlayList(ByVal ret As String) As String
         Dim i As Integer
         Dim m As Integer
-        Dim title As String = webResponse(ret)
+        Dim plsText As String = webResponse(ret)
         Dim tnurl As String = ""
         Dim taryTitle As String = ""
 
@@ -708,7 +708,7 @@ Public Class About
 
         ' webResponse rejoins lines with CRLF, so the split is on LF and the CR is stripped from
         ' each value.
-        tary = title.Split(New Char() {Chr(&HA)})
+        tary = plsText.Split(New Char() {Chr(&HA)})
         If tary Is Nothing OrElse tary.Length < 1 Then Return ""
 
         tnurl = ""
