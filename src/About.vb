@@ -12,7 +12,7 @@ Public Class About
     ''' <summary>
     ''' One slot per preset channel 1 to 16, at index channel - 1.
     ''' </summary>
-    Private ChannelMapData(MaxChannel - 1) As StreamURLData
+    Private ChannelMapData() As StreamURLData
 
     Private flag As Boolean = False
 
